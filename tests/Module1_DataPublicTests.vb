@@ -24,20 +24,7 @@ Public Class Module1_DataPublicTests
     End Sub
 
     <Fact>
-    Public Sub SleepRunsQueuedEventsForItsInterval()
-        Dim ran As Boolean
-        Using control As New Control()
-            control.CreateControl()
-            control.BeginInvoke(New MethodInvoker(Sub() ran = True))
-            Dim watch = Stopwatch.StartNew()
-            Sleep(100)
-            Assert.True(watch.Elapsed.TotalMilliseconds >= 100)
-            Assert.True(ran)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub SleepOfZeroReturnsAtOnce()
+    Public Sub SleepRunsQueuedEventsForItsIntervalAndZeroReturnsAtOnce()
         Dim ran As Boolean
         Using control As New Control()
             control.CreateControl()
@@ -46,6 +33,10 @@ Public Class Module1_DataPublicTests
             Sleep(0)
             Assert.True(watch.ElapsedMilliseconds < 50)
             Assert.False(ran)
+            watch.Restart()
+            Sleep(100)
+            Assert.True(watch.Elapsed.TotalMilliseconds >= 100)
+            Assert.True(ran)
         End Using
     End Sub
 End Class
