@@ -39,7 +39,10 @@ Module Module1_DataPublic
         CTCIndex(0) = "OFF"
         ' The "0.0" pattern always gives one decimal place, so 67 becomes "67.0" and 100 becomes
         ' "100.0", the same text CTCTo compares against. Format uses the current culture's decimal
-        ' separator, so the text matches those literals only where that separator is a point.
+        ' separator, so the tones are formatted under the invariant culture, whose separator is a
+        ' point, and the caller's culture is put back after the last one.
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
         CTCIndex(1) = Format(67, "0.0")
         CTCIndex(2) = Format(69.3, "0.0")
         CTCIndex(3) = Format(71.9, "0.0")
@@ -90,6 +93,7 @@ Module Module1_DataPublic
         CTCIndex(48) = Format(241.8, "0.0")
         CTCIndex(49) = Format(250.3, "0.0")
         CTCIndex(50) = Format(254.1, "0.0")
+        Threading.Thread.CurrentThread.CurrentCulture = Culture
 
         ' Each code is tied to its slot number, so inserting or removing an entry anywhere shifts
         ' every later index by one.

@@ -14,7 +14,14 @@ Public Class Module1_DataPublicTests
 
     <Fact>
     Public Sub CTCToAcceptsEveryStoredValueAndNothingElse()
-        CTCIndexLoad()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            CTCIndexLoad()
+            Assert.Equal("de-DE", Threading.Thread.CurrentThread.CurrentCulture.Name)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         For Each value In CTCIndex
             Assert.True(CTCTo(value), value)
         Next
