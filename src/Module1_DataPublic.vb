@@ -1402,7 +1402,7 @@ Module Module1_DataPublic
         StartTime = Date.Now
         ' A tick is 100 nanoseconds, which makes 10,000 ticks per millisecond. For example,
         ' Sleep(500) waits for 5,000,000 ticks.
-        Dim IntervalTicks As Long = Interval * 10000
+        Dim IntervalTicks As Long = Interval * TimeSpan.TicksPerMillisecond
         ' If Interval is zero or negative, this condition is false at once and the sub returns
         ' without handling any events. Between checks the loop does not yield the processor, so
         ' one core stays busy for the whole wait.
